@@ -1,3 +1,4 @@
+Imports Font = System.Drawing.Font
 Imports System.Windows.Forms
 Imports System.Drawing
 Imports System.Drawing.Color
@@ -1401,7 +1402,7 @@ Public Class PrintReport
         brc.GenerateChecksum = False
         brc.Extended = True
         brc.BarHeight = 70
-        brc.CreateDrawingImage(Color.Black, Color.White).Save("Barcode.png")
+        File.WriteAllBytes("Barcode.png", brc.CreateDrawingImage(Color.Black, Color.White).Encode(SkiaSharp.SKEncodedImageFormat.Png, 100).ToArray())
     End Sub
 
     ''' <summary>

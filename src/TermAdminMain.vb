@@ -649,6 +649,11 @@ Public Class TermAdminMain
     End Sub
 
 
+    Private Sub btnMove_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        dragging = True
+        pointClicked = New Point(e.X, e.Y)
+    End Sub
+
     Private Sub btnMove_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnMove.MouseUp
         dragging = False
     End Sub

@@ -2383,4 +2383,1329 @@ Namespace wsSOLVARA
         End Property
     End Class
 
+
+    ''' <summary>
+    ''' Service1 is the proxy of the community's web service: each method sends one SOAP 1.1
+    ''' document/literal wrapped call to Url and returns its deserialised reply.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Web.Services.WebServiceBindingAttribute(Name:="Service1Soap", [Namespace]:="http://gws.galvatec.com/")>  _
+    Partial Public Class Service1
+        Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
+
+        Public Sub New()
+            MyBase.New
+            Me.Url = Global.TermAdmin.My.MySettings.Default.TermAdmin_wsSOLVARA_Service1
+        End Sub
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://gws.galvatec.com/GetCommunity", RequestNamespace:="http://gws.galvatec.com/", ResponseNamespace:="http://gws.galvatec.com/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function GetCommunity(ByVal cmy As String) As Community
+            Dim results() As Object = Me.Invoke("GetCommunity", New Object() {cmy})
+            Return CType(results(0),Community)
+        End Function
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://gws.galvatec.com/GetBalance", RequestNamespace:="http://gws.galvatec.com/", ResponseNamespace:="http://gws.galvatec.com/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function GetBalance(ByVal lid As Long) As String
+            Dim results() As Object = Me.Invoke("GetBalance", New Object() {lid})
+            Return CType(results(0),String)
+        End Function
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://gws.galvatec.com/UpdateVenue", RequestNamespace:="http://gws.galvatec.com/", ResponseNamespace:="http://gws.galvatec.com/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function UpdateVenue(ByVal vnu As Venue) As String
+            Dim results() As Object = Me.Invoke("UpdateVenue", New Object() {vnu})
+            Return CType(results(0),String)
+        End Function
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://gws.galvatec.com/AddGroup", RequestNamespace:="http://gws.galvatec.com/", ResponseNamespace:="http://gws.galvatec.com/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function AddGroup(ByVal org As String, ByVal grp As String, ByVal pwd As String, ByVal tax As Double) As String
+            Dim results() As Object = Me.Invoke("AddGroup", New Object() {org, grp, pwd, tax})
+            Return CType(results(0),String)
+        End Function
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://gws.galvatec.com/NewTerminal", RequestNamespace:="http://gws.galvatec.com/", ResponseNamespace:="http://gws.galvatec.com/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function NewTerminal(ByVal vnu As Venue) As Venue
+            Dim results() As Object = Me.Invoke("NewTerminal", New Object() {vnu})
+            Return CType(results(0),Venue)
+        End Function
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://gws.galvatec.com/AdjustAccount", RequestNamespace:="http://gws.galvatec.com/", ResponseNamespace:="http://gws.galvatec.com/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function AdjustAccount(ByVal lid As Long, ByVal amt As Double, ByVal usr As String) As String
+            Dim results() As Object = Me.Invoke("AdjustAccount", New Object() {lid, amt, usr})
+            Return CType(results(0),String)
+        End Function
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://gws.galvatec.com/cashTransferLog", RequestNamespace:="http://gws.galvatec.com/", ResponseNamespace:="http://gws.galvatec.com/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function cashTransferLog(ByVal org As String, ByVal grp As String, ByVal ven As String, ByVal lid As Long, ByVal amt As Double) As String
+            Dim results() As Object = Me.Invoke("cashTransferLog", New Object() {org, grp, ven, lid, amt})
+            Return CType(results(0),String)
+        End Function
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://gws.galvatec.com/SendMessage", RequestNamespace:="http://gws.galvatec.com/", ResponseNamespace:="http://gws.galvatec.com/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function SendMessage(ByVal lid As Long, ByVal grp As String, ByVal ven As String, ByVal msg As String) As String
+            Dim results() As Object = Me.Invoke("SendMessage", New Object() {lid, grp, ven, msg})
+            Return CType(results(0),String)
+        End Function
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://gws.galvatec.com/GetTracks", RequestNamespace:="http://gws.galvatec.com/", ResponseNamespace:="http://gws.galvatec.com/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function GetTracks(ByVal lid As String) As Tracks
+            Dim results() As Object = Me.Invoke("GetTracks", New Object() {lid})
+            Return CType(results(0),Tracks)
+        End Function
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://gws.galvatec.com/getJackpot", RequestNamespace:="http://gws.galvatec.com/", ResponseNamespace:="http://gws.galvatec.com/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function getJackpot() As System.Data.DataSet
+            Dim results() As Object = Me.Invoke("getJackpot", New Object() {})
+            Return CType(results(0),System.Data.DataSet)
+        End Function
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://gws.galvatec.com/putJackpot", RequestNamespace:="http://gws.galvatec.com/", ResponseNamespace:="http://gws.galvatec.com/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function putJackpot(ByVal ds As System.Data.DataSet) As String
+            Dim results() As Object = Me.Invoke("putJackpot", New Object() {ds})
+            Return CType(results(0),String)
+        End Function
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://gws.galvatec.com/GetTransferlog", RequestNamespace:="http://gws.galvatec.com/", ResponseNamespace:="http://gws.galvatec.com/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function GetTransferlog(ByVal lid As Long, ByVal org As String, ByVal grp As String, ByVal sdt As String, ByVal edt As String) As cashTransfer
+            Dim results() As Object = Me.Invoke("GetTransferlog", New Object() {lid, org, grp, sdt, edt})
+            Return CType(results(0),cashTransfer)
+        End Function
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://gws.galvatec.com/GetTransactions", RequestNamespace:="http://gws.galvatec.com/", ResponseNamespace:="http://gws.galvatec.com/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function GetTransactions(ByVal lid As Long, ByVal org As String, ByVal grp As String, ByVal sdt As String, ByVal edt As String) As Transactions
+            Dim results() As Object = Me.Invoke("GetTransactions", New Object() {lid, org, grp, sdt, edt})
+            Return CType(results(0),Transactions)
+        End Function
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://gws.galvatec.com/GetVenueSummary", RequestNamespace:="http://gws.galvatec.com/", ResponseNamespace:="http://gws.galvatec.com/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function GetVenueSummary(ByVal org As String, ByVal grp As String, ByVal sdt As String, ByVal edt As String, ByVal inLocale As Boolean) As VenueSummary
+            Dim results() As Object = Me.Invoke("GetVenueSummary", New Object() {org, grp, sdt, edt, inLocale})
+            Return CType(results(0),VenueSummary)
+        End Function
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://gws.galvatec.com/GetDateSummary", RequestNamespace:="http://gws.galvatec.com/", ResponseNamespace:="http://gws.galvatec.com/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function GetDateSummary(ByVal lid As Long, ByVal org As String, ByVal grp As String, ByVal sdt As String, ByVal edt As String, ByVal inLocale As Boolean) As DateSummary
+            Dim results() As Object = Me.Invoke("GetDateSummary", New Object() {lid, org, grp, sdt, edt, inLocale})
+            Return CType(results(0),DateSummary)
+        End Function
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://gws.galvatec.com/GetDayReport", RequestNamespace:="http://gws.galvatec.com/", ResponseNamespace:="http://gws.galvatec.com/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function GetDayReport(ByVal lid As Long, ByVal org As String, ByVal grp As String, ByVal sdt As String, ByVal edt As String, ByVal inLocale As Boolean) As DayReport
+            Dim results() As Object = Me.Invoke("GetDayReport", New Object() {lid, org, grp, sdt, edt, inLocale})
+            Return CType(results(0),DayReport)
+        End Function
+    End Class
+
+    ''' <summary>
+    ''' Transactions is the reply of GetTransactions: ntx tickets in trx.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.3082"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://gws.galvatec.com/"),  _
+     System.SerializableAttribute()>  _
+    Public Class Transactions
+
+        Private exmField As String
+
+        Private ntxField As Integer
+
+        Private trxField As transactioninfo()
+
+        Public Property exm() As String
+            Get
+                Return Me.exmField
+            End Get
+            Set
+                Me.exmField = value
+            End Set
+        End Property
+
+        Public Property ntx() As Integer
+            Get
+                Return Me.ntxField
+            End Get
+            Set
+                Me.ntxField = value
+            End Set
+        End Property
+
+        Public Property trx() As transactioninfo()
+            Get
+                Return Me.trxField
+            End Get
+            Set
+                Me.trxField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' One ticket of the transaction register. dat and cdt are yyyy-MM-dd text.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.3082"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://gws.galvatec.com/"),  _
+     System.SerializableAttribute()>  _
+    Public Class transactioninfo
+
+        Private tidField As String
+
+        Private trkField As String
+
+        Private datField As String
+
+        Private serField As String
+
+        Private racField As Integer
+
+        Private exrField As Double
+
+        Private dolField As Double
+
+        Private tpsField As String
+
+        Private txtField As String
+
+        Private amtField As Double
+
+        Private payField As Double
+
+        Private rfdField As Double
+
+        Private cdtField As String
+
+        Private ctmField As String
+
+        Private stsField As String
+
+        Private flgField As Integer
+
+        Private sptField As String
+
+        Private venField As String
+
+        Private vnsField As String
+
+        Public Property tid() As String
+            Get
+                Return Me.tidField
+            End Get
+            Set
+                Me.tidField = value
+            End Set
+        End Property
+
+        Public Property trk() As String
+            Get
+                Return Me.trkField
+            End Get
+            Set
+                Me.trkField = value
+            End Set
+        End Property
+
+        Public Property dat() As String
+            Get
+                Return Me.datField
+            End Get
+            Set
+                Me.datField = value
+            End Set
+        End Property
+
+        Public Property ser() As String
+            Get
+                Return Me.serField
+            End Get
+            Set
+                Me.serField = value
+            End Set
+        End Property
+
+        Public Property rac() As Integer
+            Get
+                Return Me.racField
+            End Get
+            Set
+                Me.racField = value
+            End Set
+        End Property
+
+        Public Property exr() As Double
+            Get
+                Return Me.exrField
+            End Get
+            Set
+                Me.exrField = value
+            End Set
+        End Property
+
+        Public Property dol() As Double
+            Get
+                Return Me.dolField
+            End Get
+            Set
+                Me.dolField = value
+            End Set
+        End Property
+
+        Public Property tps() As String
+            Get
+                Return Me.tpsField
+            End Get
+            Set
+                Me.tpsField = value
+            End Set
+        End Property
+
+        Public Property txt() As String
+            Get
+                Return Me.txtField
+            End Get
+            Set
+                Me.txtField = value
+            End Set
+        End Property
+
+        Public Property amt() As Double
+            Get
+                Return Me.amtField
+            End Get
+            Set
+                Me.amtField = value
+            End Set
+        End Property
+
+        Public Property pay() As Double
+            Get
+                Return Me.payField
+            End Get
+            Set
+                Me.payField = value
+            End Set
+        End Property
+
+        Public Property rfd() As Double
+            Get
+                Return Me.rfdField
+            End Get
+            Set
+                Me.rfdField = value
+            End Set
+        End Property
+
+        Public Property cdt() As String
+            Get
+                Return Me.cdtField
+            End Get
+            Set
+                Me.cdtField = value
+            End Set
+        End Property
+
+        Public Property ctm() As String
+            Get
+                Return Me.ctmField
+            End Get
+            Set
+                Me.ctmField = value
+            End Set
+        End Property
+
+        Public Property sts() As String
+            Get
+                Return Me.stsField
+            End Get
+            Set
+                Me.stsField = value
+            End Set
+        End Property
+
+        Public Property flg() As Integer
+            Get
+                Return Me.flgField
+            End Get
+            Set
+                Me.flgField = value
+            End Set
+        End Property
+
+        Public Property spt() As String
+            Get
+                Return Me.sptField
+            End Get
+            Set
+                Me.sptField = value
+            End Set
+        End Property
+
+        Public Property ven() As String
+            Get
+                Return Me.venField
+            End Get
+            Set
+                Me.venField = value
+            End Set
+        End Property
+
+        Public Property vns() As String
+            Get
+                Return Me.vnsField
+            End Get
+            Set
+                Me.vnsField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' cashTransfer is the reply of GetTransferlog: ntx transfers in trx.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.3082"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://gws.galvatec.com/"),  _
+     System.SerializableAttribute()>  _
+    Public Class cashTransfer
+
+        Private exmField As String
+
+        Private ntxField As Integer
+
+        Private trxField As transferinfo()
+
+        Public Property exm() As String
+            Get
+                Return Me.exmField
+            End Get
+            Set
+                Me.exmField = value
+            End Set
+        End Property
+
+        Public Property ntx() As Integer
+            Get
+                Return Me.ntxField
+            End Get
+            Set
+                Me.ntxField = value
+            End Set
+        End Property
+
+        Public Property trx() As transferinfo()
+            Get
+                Return Me.trxField
+            End Get
+            Set
+                Me.trxField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' One cash transfer: vac and mac are the venue's and the master's balances after it.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.3082"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://gws.galvatec.com/"),  _
+     System.SerializableAttribute()>  _
+    Public Class transferinfo
+
+        Private datField As String
+
+        Private orgField As String
+
+        Private grpField As String
+
+        Private venField As String
+
+        Private lidField As Long
+
+        Private vacField As Double
+
+        Private macField As Double
+
+        Private amtField As Double
+
+        Public Property dat() As String
+            Get
+                Return Me.datField
+            End Get
+            Set
+                Me.datField = value
+            End Set
+        End Property
+
+        Public Property org() As String
+            Get
+                Return Me.orgField
+            End Get
+            Set
+                Me.orgField = value
+            End Set
+        End Property
+
+        Public Property grp() As String
+            Get
+                Return Me.grpField
+            End Get
+            Set
+                Me.grpField = value
+            End Set
+        End Property
+
+        Public Property ven() As String
+            Get
+                Return Me.venField
+            End Get
+            Set
+                Me.venField = value
+            End Set
+        End Property
+
+        Public Property lid() As Long
+            Get
+                Return Me.lidField
+            End Get
+            Set
+                Me.lidField = value
+            End Set
+        End Property
+
+        Public Property vac() As Double
+            Get
+                Return Me.vacField
+            End Get
+            Set
+                Me.vacField = value
+            End Set
+        End Property
+
+        Public Property mac() As Double
+            Get
+                Return Me.macField
+            End Get
+            Set
+                Me.macField = value
+            End Set
+        End Property
+
+        Public Property amt() As Double
+            Get
+                Return Me.amtField
+            End Get
+            Set
+                Me.amtField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' VenueSummary is the reply of GetVenueSummary: nvn venue rows in trx and their totals.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.3082"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://gws.galvatec.com/"),  _
+     System.SerializableAttribute()>  _
+    Public Class VenueSummary
+
+        Private exmField As String
+
+        Private nvnField As Integer
+
+        Private amtField As Double
+
+        Private payField As Double
+
+        Private cntField As Integer
+
+        Private avgField As Double
+
+        Private rfdField As Double
+
+        Private trxField As vensuminfo()
+
+        Public Property exm() As String
+            Get
+                Return Me.exmField
+            End Get
+            Set
+                Me.exmField = value
+            End Set
+        End Property
+
+        Public Property nvn() As Integer
+            Get
+                Return Me.nvnField
+            End Get
+            Set
+                Me.nvnField = value
+            End Set
+        End Property
+
+        Public Property amt() As Double
+            Get
+                Return Me.amtField
+            End Get
+            Set
+                Me.amtField = value
+            End Set
+        End Property
+
+        Public Property pay() As Double
+            Get
+                Return Me.payField
+            End Get
+            Set
+                Me.payField = value
+            End Set
+        End Property
+
+        Public Property cnt() As Integer
+            Get
+                Return Me.cntField
+            End Get
+            Set
+                Me.cntField = value
+            End Set
+        End Property
+
+        Public Property avg() As Double
+            Get
+                Return Me.avgField
+            End Get
+            Set
+                Me.avgField = value
+            End Set
+        End Property
+
+        Public Property rfd() As Double
+            Get
+                Return Me.rfdField
+            End Get
+            Set
+                Me.rfdField = value
+            End Set
+        End Property
+
+        Public Property trx() As vensuminfo()
+            Get
+                Return Me.trxField
+            End Get
+            Set
+                Me.trxField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' One venue's row of the venue summary.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.3082"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://gws.galvatec.com/"),  _
+     System.SerializableAttribute()>  _
+    Public Class vensuminfo
+
+        Private venField As String
+
+        Private amtField As Double
+
+        Private payField As Double
+
+        Private cntField As Integer
+
+        Private avgField As Double
+
+        Private rfdField As Double
+
+        Public Property ven() As String
+            Get
+                Return Me.venField
+            End Get
+            Set
+                Me.venField = value
+            End Set
+        End Property
+
+        Public Property amt() As Double
+            Get
+                Return Me.amtField
+            End Get
+            Set
+                Me.amtField = value
+            End Set
+        End Property
+
+        Public Property pay() As Double
+            Get
+                Return Me.payField
+            End Get
+            Set
+                Me.payField = value
+            End Set
+        End Property
+
+        Public Property cnt() As Integer
+            Get
+                Return Me.cntField
+            End Get
+            Set
+                Me.cntField = value
+            End Set
+        End Property
+
+        Public Property avg() As Double
+            Get
+                Return Me.avgField
+            End Get
+            Set
+                Me.avgField = value
+            End Set
+        End Property
+
+        Public Property rfd() As Double
+            Get
+                Return Me.rfdField
+            End Get
+            Set
+                Me.rfdField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' DateSummary is the reply of GetDateSummary: nvn date rows in trx and their totals.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.3082"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://gws.galvatec.com/"),  _
+     System.SerializableAttribute()>  _
+    Public Class DateSummary
+
+        Private exmField As String
+
+        Private nvnField As Integer
+
+        Private amtField As Double
+
+        Private payField As Double
+
+        Private cntField As Integer
+
+        Private avgField As Double
+
+        Private rfdField As Double
+
+        Private trxField As datsuminfo()
+
+        Public Property exm() As String
+            Get
+                Return Me.exmField
+            End Get
+            Set
+                Me.exmField = value
+            End Set
+        End Property
+
+        Public Property nvn() As Integer
+            Get
+                Return Me.nvnField
+            End Get
+            Set
+                Me.nvnField = value
+            End Set
+        End Property
+
+        Public Property amt() As Double
+            Get
+                Return Me.amtField
+            End Get
+            Set
+                Me.amtField = value
+            End Set
+        End Property
+
+        Public Property pay() As Double
+            Get
+                Return Me.payField
+            End Get
+            Set
+                Me.payField = value
+            End Set
+        End Property
+
+        Public Property cnt() As Integer
+            Get
+                Return Me.cntField
+            End Get
+            Set
+                Me.cntField = value
+            End Set
+        End Property
+
+        Public Property avg() As Double
+            Get
+                Return Me.avgField
+            End Get
+            Set
+                Me.avgField = value
+            End Set
+        End Property
+
+        Public Property rfd() As Double
+            Get
+                Return Me.rfdField
+            End Get
+            Set
+                Me.rfdField = value
+            End Set
+        End Property
+
+        Public Property trx() As datsuminfo()
+            Get
+                Return Me.trxField
+            End Get
+            Set
+                Me.trxField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' One date's row of the date summary.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.3082"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://gws.galvatec.com/"),  _
+     System.SerializableAttribute()>  _
+    Public Class datsuminfo
+
+        Private datField As String
+
+        Private amtField As Double
+
+        Private payField As Double
+
+        Private cntField As Integer
+
+        Private avgField As Double
+
+        Private rfdField As Double
+
+        Public Property dat() As String
+            Get
+                Return Me.datField
+            End Get
+            Set
+                Me.datField = value
+            End Set
+        End Property
+
+        Public Property amt() As Double
+            Get
+                Return Me.amtField
+            End Get
+            Set
+                Me.amtField = value
+            End Set
+        End Property
+
+        Public Property pay() As Double
+            Get
+                Return Me.payField
+            End Get
+            Set
+                Me.payField = value
+            End Set
+        End Property
+
+        Public Property cnt() As Integer
+            Get
+                Return Me.cntField
+            End Get
+            Set
+                Me.cntField = value
+            End Set
+        End Property
+
+        Public Property avg() As Double
+            Get
+                Return Me.avgField
+            End Get
+            Set
+                Me.avgField = value
+            End Set
+        End Property
+
+        Public Property rfd() As Double
+            Get
+                Return Me.rfdField
+            End Get
+            Set
+                Me.rfdField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' DayReport is the reply of GetDayReport: amounts, payouts and counts for Active (A), Resolved (R),
+    ''' Settled (S) and Total (T), then cspt sport rows, ctps pool rows and ctid track rows.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.3082"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://gws.galvatec.com/"),  _
+     System.SerializableAttribute()>  _
+    Public Class DayReport
+
+        Private exmField As String
+
+        Private amtAField As Double
+
+        Private amtRField As Double
+
+        Private amtSField As Double
+
+        Private amtTField As Double
+
+        Private payAField As Double
+
+        Private payRField As Double
+
+        Private paySField As Double
+
+        Private payTField As Double
+
+        Private cntAField As Integer
+
+        Private cntRField As Integer
+
+        Private cntSField As Integer
+
+        Private cntTField As Integer
+
+        Private csptField As Integer
+
+        Private sptField As sptinfo()
+
+        Private ctpsField As Integer
+
+        Private tpsField As tpsinfo()
+
+        Private ctidField As Integer
+
+        Private tidField As tidinfo()
+
+        Public Property exm() As String
+            Get
+                Return Me.exmField
+            End Get
+            Set
+                Me.exmField = value
+            End Set
+        End Property
+
+        Public Property amtA() As Double
+            Get
+                Return Me.amtAField
+            End Get
+            Set
+                Me.amtAField = value
+            End Set
+        End Property
+
+        Public Property amtR() As Double
+            Get
+                Return Me.amtRField
+            End Get
+            Set
+                Me.amtRField = value
+            End Set
+        End Property
+
+        Public Property amtS() As Double
+            Get
+                Return Me.amtSField
+            End Get
+            Set
+                Me.amtSField = value
+            End Set
+        End Property
+
+        Public Property amtT() As Double
+            Get
+                Return Me.amtTField
+            End Get
+            Set
+                Me.amtTField = value
+            End Set
+        End Property
+
+        Public Property payA() As Double
+            Get
+                Return Me.payAField
+            End Get
+            Set
+                Me.payAField = value
+            End Set
+        End Property
+
+        Public Property payR() As Double
+            Get
+                Return Me.payRField
+            End Get
+            Set
+                Me.payRField = value
+            End Set
+        End Property
+
+        Public Property payS() As Double
+            Get
+                Return Me.paySField
+            End Get
+            Set
+                Me.paySField = value
+            End Set
+        End Property
+
+        Public Property payT() As Double
+            Get
+                Return Me.payTField
+            End Get
+            Set
+                Me.payTField = value
+            End Set
+        End Property
+
+        Public Property cntA() As Integer
+            Get
+                Return Me.cntAField
+            End Get
+            Set
+                Me.cntAField = value
+            End Set
+        End Property
+
+        Public Property cntR() As Integer
+            Get
+                Return Me.cntRField
+            End Get
+            Set
+                Me.cntRField = value
+            End Set
+        End Property
+
+        Public Property cntS() As Integer
+            Get
+                Return Me.cntSField
+            End Get
+            Set
+                Me.cntSField = value
+            End Set
+        End Property
+
+        Public Property cntT() As Integer
+            Get
+                Return Me.cntTField
+            End Get
+            Set
+                Me.cntTField = value
+            End Set
+        End Property
+
+        Public Property cspt() As Integer
+            Get
+                Return Me.csptField
+            End Get
+            Set
+                Me.csptField = value
+            End Set
+        End Property
+
+        Public Property spt() As sptinfo()
+            Get
+                Return Me.sptField
+            End Get
+            Set
+                Me.sptField = value
+            End Set
+        End Property
+
+        Public Property ctps() As Integer
+            Get
+                Return Me.ctpsField
+            End Get
+            Set
+                Me.ctpsField = value
+            End Set
+        End Property
+
+        Public Property tps() As tpsinfo()
+            Get
+                Return Me.tpsField
+            End Get
+            Set
+                Me.tpsField = value
+            End Set
+        End Property
+
+        Public Property ctid() As Integer
+            Get
+                Return Me.ctidField
+            End Get
+            Set
+                Me.ctidField = value
+            End Set
+        End Property
+
+        Public Property tid() As tidinfo()
+            Get
+                Return Me.tidField
+            End Get
+            Set
+                Me.tidField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' One sport's row of the day report.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.3082"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://gws.galvatec.com/"),  _
+     System.SerializableAttribute()>  _
+    Public Class sptinfo
+
+        Private sptField As String
+
+        Private amtField As Double
+
+        Private payField As Double
+
+        Private cntField As Integer
+
+        Private avgField As Double
+
+        Public Property spt() As String
+            Get
+                Return Me.sptField
+            End Get
+            Set
+                Me.sptField = value
+            End Set
+        End Property
+
+        Public Property amt() As Double
+            Get
+                Return Me.amtField
+            End Get
+            Set
+                Me.amtField = value
+            End Set
+        End Property
+
+        Public Property pay() As Double
+            Get
+                Return Me.payField
+            End Get
+            Set
+                Me.payField = value
+            End Set
+        End Property
+
+        Public Property cnt() As Integer
+            Get
+                Return Me.cntField
+            End Get
+            Set
+                Me.cntField = value
+            End Set
+        End Property
+
+        Public Property avg() As Double
+            Get
+                Return Me.avgField
+            End Get
+            Set
+                Me.avgField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' One pool's row of the day report: tps is its code and tpl its name.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.3082"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://gws.galvatec.com/"),  _
+     System.SerializableAttribute()>  _
+    Public Class tpsinfo
+
+        Private tpsField As String
+
+        Private tplField As String
+
+        Private amtField As Double
+
+        Private payField As Double
+
+        Private cntField As Integer
+
+        Private avgField As Double
+
+        Public Property tps() As String
+            Get
+                Return Me.tpsField
+            End Get
+            Set
+                Me.tpsField = value
+            End Set
+        End Property
+
+        Public Property tpl() As String
+            Get
+                Return Me.tplField
+            End Get
+            Set
+                Me.tplField = value
+            End Set
+        End Property
+
+        Public Property amt() As Double
+            Get
+                Return Me.amtField
+            End Get
+            Set
+                Me.amtField = value
+            End Set
+        End Property
+
+        Public Property pay() As Double
+            Get
+                Return Me.payField
+            End Get
+            Set
+                Me.payField = value
+            End Set
+        End Property
+
+        Public Property cnt() As Integer
+            Get
+                Return Me.cntField
+            End Get
+            Set
+                Me.cntField = value
+            End Set
+        End Property
+
+        Public Property avg() As Double
+            Get
+                Return Me.avgField
+            End Get
+            Set
+                Me.avgField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' One track's row of the day report.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.3082"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://gws.galvatec.com/"),  _
+     System.SerializableAttribute()>  _
+    Public Class tidinfo
+
+        Private tidField As String
+
+        Private trkField As String
+
+        Private amtField As Double
+
+        Private payField As Double
+
+        Private cntField As Integer
+
+        Private avgField As Double
+
+        Public Property tid() As String
+            Get
+                Return Me.tidField
+            End Get
+            Set
+                Me.tidField = value
+            End Set
+        End Property
+
+        Public Property trk() As String
+            Get
+                Return Me.trkField
+            End Get
+            Set
+                Me.trkField = value
+            End Set
+        End Property
+
+        Public Property amt() As Double
+            Get
+                Return Me.amtField
+            End Get
+            Set
+                Me.amtField = value
+            End Set
+        End Property
+
+        Public Property pay() As Double
+            Get
+                Return Me.payField
+            End Get
+            Set
+                Me.payField = value
+            End Set
+        End Property
+
+        Public Property cnt() As Integer
+            Get
+                Return Me.cntField
+            End Get
+            Set
+                Me.cntField = value
+            End Set
+        End Property
+
+        Public Property avg() As Double
+            Get
+                Return Me.avgField
+            End Get
+            Set
+                Me.avgField = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' BetReply is declared by PrintReport and read by nothing.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.3082"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://gws.galvatec.com/"),  _
+     System.SerializableAttribute()>  _
+    Public Class BetReply
+    End Class
+
 End Namespace
