@@ -1025,6 +1025,7 @@ Partial Class TermAdminMain
         Me.Buttons1.Size = New System.Drawing.Size(131, 38)
         Me.Buttons1.TabIndex = 402
         Me.Buttons1.Tag = "7"
+        Me.Buttons1.Text = "SET POTS"
         Me.Buttons1.ThemeColor = System.Drawing.Color.SteelBlue
         Me.Buttons1.ToggleColor = System.Drawing.Color.SteelBlue
         Me.Buttons1.Transparency = CType(0, Short)

@@ -620,6 +620,11 @@ Public Class TermAdminMain
         SendMessage()
     End Sub
 
+    Private Sub Buttons1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttons1.Click
+        Dim pots As New SetPots
+        pots.ShowDialog(Me)
+    End Sub
+
     Private Sub btnAddGroup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddGroup.Click
         AddNewGroup()
     End Sub
