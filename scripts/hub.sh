@@ -6,4 +6,4 @@ mono "$PWD/stubs/HubService/bin/Debug/net48/HubService.exe" "$HUB_PORT" &
 hub_pid=$!
 trap 'kill $hub_pid 2>/dev/null' EXIT
 for i in $(seq 50); do (echo > "/dev/tcp/127.0.0.1/$HUB_PORT") 2>/dev/null && break; sleep 0.2; done
-export http_proxy=http://127.0.0.1:$HUB_PORT MONO_IOMAP=all
+export http_proxy=http://127.0.0.1:$HUB_PORT
