@@ -312,30 +312,30 @@ Module HubService
         Return rows.ToArray()
     End Function
 
-    Private Function Avg(ByVal amt As Double, ByVal cnt As Integer) As Double
-        Return If(cnt = 0, 0, Math.Round(amt / cnt, 2))
+    ' Sets amt, pay, cnt and avg of a summary or one of its rows from its tickets.
+    Private Function Totalled(Of T)(ByVal target As T, ByVal tickets As IEnumerable(Of transactioninfo)) As T
+        Dim o As Object = target
+        o.amt = tickets.Sum(Function(x) x.amt)
+        o.pay = tickets.Sum(Function(x) x.pay)
+        o.cnt = tickets.Count()
+        o.avg = If(o.cnt = 0, 0, Math.Round(o.amt / o.cnt, 2))
+        Return target
     End Function
 
     Private Function VenueSummary(ByVal a As XmlElement) As VenueSummary
         Dim rows As transactioninfo() = Sold(a)
-        Dim r As New VenueSummary With {.exm = "success", .amt = rows.Sum(Function(t) t.amt), .pay = rows.Sum(Function(t) t.pay),
-            .rfd = rows.Sum(Function(t) t.rfd), .cnt = rows.Length}
-        r.avg = Avg(r.amt, r.cnt)
+        Dim r As VenueSummary = Totalled(New VenueSummary With {.exm = "success", .rfd = rows.Sum(Function(t) t.rfd)}, rows)
         r.trx = (From t In rows Group By t.vns, t.ven Into g = Group
-                 Select New vensuminfo With {.ven = ven, .amt = g.Sum(Function(x) x.amt), .pay = g.Sum(Function(x) x.pay), .cnt = g.Count(),
-                     .avg = Avg(g.Sum(Function(x) x.amt), g.Count()), .rfd = g.Sum(Function(x) x.rfd)}).ToArray()
+                 Select Totalled(New vensuminfo With {.ven = ven, .rfd = g.Sum(Function(x) x.rfd)}, g)).ToArray()
         r.nvn = r.trx.Length
         Return r
     End Function
 
     Private Function DateSummary(ByVal a As XmlElement) As DateSummary
         Dim rows As transactioninfo() = Sold(a)
-        Dim r As New DateSummary With {.exm = "success", .amt = rows.Sum(Function(t) t.amt), .pay = rows.Sum(Function(t) t.pay),
-            .rfd = rows.Sum(Function(t) t.rfd), .cnt = rows.Length}
-        r.avg = Avg(r.amt, r.cnt)
+        Dim r As DateSummary = Totalled(New DateSummary With {.exm = "success", .rfd = rows.Sum(Function(t) t.rfd)}, rows)
         r.trx = (From t In rows Group By dat = t.dat.Substring(0, 10) Into g = Group Order By dat
-                 Select New datsuminfo With {.dat = dat, .amt = g.Sum(Function(x) x.amt), .pay = g.Sum(Function(x) x.pay), .cnt = g.Count(),
-                     .avg = Avg(g.Sum(Function(x) x.amt), g.Count()), .rfd = g.Sum(Function(x) x.rfd)}).ToArray()
+                 Select Totalled(New datsuminfo With {.dat = dat, .rfd = g.Sum(Function(x) x.rfd)}, g)).ToArray()
         r.nvn = r.trx.Length
         Return r
     End Function
@@ -348,15 +348,10 @@ Module HubService
         r.amtR = resolved.Sum(Function(t) t.amt) : r.payR = resolved.Sum(Function(t) t.pay) : r.cntR = resolved.Count()
         r.amtS = settled.Sum(Function(t) t.amt) : r.payS = settled.Sum(Function(t) t.pay) : r.cntS = settled.Count()
         r.amtT = rows.Sum(Function(t) t.amt) : r.payT = rows.Sum(Function(t) t.pay) : r.cntT = rows.Length
-        r.spt = (From t In rows Group By t.spt Into g = Group Order By spt
-                 Select New sptinfo With {.spt = spt, .amt = g.Sum(Function(x) x.amt), .pay = g.Sum(Function(x) x.pay), .cnt = g.Count(),
-                     .avg = Avg(g.Sum(Function(x) x.amt), g.Count())}).ToArray()
+        r.spt = (From t In rows Group By t.spt Into g = Group Order By spt Select Totalled(New sptinfo With {.spt = spt}, g)).ToArray()
         r.tps = (From t In rows Group By t.tps Into g = Group Order By tps
-                 Select New tpsinfo With {.tps = tps, .tpl = pools.First(Function(p) p.tps = tps).tpl, .amt = g.Sum(Function(x) x.amt),
-                     .pay = g.Sum(Function(x) x.pay), .cnt = g.Count(), .avg = Avg(g.Sum(Function(x) x.amt), g.Count())}).ToArray()
-        r.tid = (From t In rows Group By t.tid, t.trk Into g = Group Order By tid
-                 Select New tidinfo With {.tid = tid, .trk = trk, .amt = g.Sum(Function(x) x.amt), .pay = g.Sum(Function(x) x.pay),
-                     .cnt = g.Count(), .avg = Avg(g.Sum(Function(x) x.amt), g.Count())}).ToArray()
+                 Select Totalled(New tpsinfo With {.tps = tps, .tpl = pools.First(Function(p) p.tps = tps).tpl}, g)).ToArray()
+        r.tid = (From t In rows Group By t.tid, t.trk Into g = Group Order By tid Select Totalled(New tidinfo With {.tid = tid, .trk = trk}, g)).ToArray()
         r.cspt = r.spt.Length : r.ctps = r.tps.Length : r.ctid = r.tid.Length
         Return r
     End Function
