@@ -126,34 +126,34 @@ Module HubService
     End Sub
 
     Private Function Envelope(ByVal method As String, ByVal result As Object) As Byte()
-        Using ms As New MemoryStream
-            Using w As XmlWriter = XmlWriter.Create(ms, New XmlWriterSettings With {.Encoding = New UTF8Encoding(False)})
-                w.WriteStartDocument()
-                w.WriteStartElement("soap", "Envelope", soapNs)
-                w.WriteStartElement("Body", soapNs)
-                w.WriteStartElement(method & "Response", ns)
-                If TypeOf result Is String Then
-                    w.WriteElementString(method & "Result", ns, CStr(result))
-                Else
-                    Dim names As New XmlSerializerNamespaces
-                    names.Add("", ns)
-                    Serializer(result.GetType(), method & "Result").Serialize(w, result, names)
-                End If
-                w.WriteEndDocument()
-            End Using
-            Return ms.ToArray()
-        End Using
+        Return Soap(Sub(w)
+                        w.WriteStartElement(method & "Response", ns)
+                        If TypeOf result Is String Then
+                            w.WriteElementString(method & "Result", ns, CStr(result))
+                        Else
+                            Dim names As New XmlSerializerNamespaces
+                            names.Add("", ns)
+                            Serializer(result.GetType(), method & "Result").Serialize(w, result, names)
+                        End If
+                    End Sub)
     End Function
 
     Private Function Fault(ByVal message As String) As Byte()
+        Return Soap(Sub(w)
+                        w.WriteStartElement("Fault", soapNs)
+                        w.WriteElementString("faultcode", "", "soap:Server")
+                        w.WriteElementString("faultstring", "", message)
+                    End Sub)
+    End Function
+
+    ' A SOAP envelope whose body the given writer fills.
+    Private Function Soap(ByVal body As Action(Of XmlWriter)) As Byte()
         Using ms As New MemoryStream
             Using w As XmlWriter = XmlWriter.Create(ms, New XmlWriterSettings With {.Encoding = New UTF8Encoding(False)})
                 w.WriteStartDocument()
                 w.WriteStartElement("soap", "Envelope", soapNs)
                 w.WriteStartElement("Body", soapNs)
-                w.WriteStartElement("Fault", soapNs)
-                w.WriteElementString("faultcode", "", "soap:Server")
-                w.WriteElementString("faultstring", "", message)
+                body(w)
                 w.WriteEndDocument()
             End Using
             Return ms.ToArray()
