@@ -234,6 +234,11 @@ Public Class TermAdminMain
     Private Sub UpdateVenue()
         If VenChanged Then
             Dim vnu As New wsSOLVARA.Venue
+            Dim nLid As Long, nFlg As Integer, nAmt As Double
+            If vdx < 0 OrElse Not (Long.TryParse(b(1).Text, nLid) And Double.TryParse(b(6).Text, nAmt) And Double.TryParse(b(7).Text, nAmt) And Integer.TryParse(b(13).Text, nFlg)) Then
+                ans = qa.Answer("UPDATE VENUE||NEED A VENUE AND NUMBERS|IN LOCATION ID, RESERVED, FLAG", Qax.Presets.onlyOK, "", 0, 0, 408, 496)
+                Exit Sub
+            End If
 
             vnu.lid = Int64.Parse(b(1).Text)
             vnu.org = b(2).Text.Trim
@@ -557,14 +562,20 @@ Public Class TermAdminMain
                 End Select
                 b(x).Text = tText
                 If x < 13 Then b(x + 1).Focus() Else b(1).Focus()
-            Case Chr(Keys.Right), Chr(Keys.Down)
+        End Select
+    End Sub
+
+    Private Sub b1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles b1.KeyDown, b2.KeyDown, b3.KeyDown, b4.KeyDown, b5.KeyDown, b6.KeyDown, b7.KeyDown, b8.KeyDown, b9.KeyDown, b10.KeyDown, b11.KeyDown, b12.KeyDown, b13.KeyDown
+        Dim x As Integer = sender.Tag
+        Select Case e.KeyCode
+            Case Keys.Right, Keys.Down
                 x += 1
                 If x > 13 Then
                     b(1).Focus()
                 Else
                     b(x).Focus()
                 End If
-            Case Chr(Keys.Left), Chr(Keys.Up)
+            Case Keys.Left, Keys.Up
                 x -= 1
                 If x > 0 Then
                     b(x).Focus()

@@ -66,6 +66,7 @@ Public Class MainFormTests
     <Fact>
     Public Sub EditingAVenueStoresItThroughTheService()
         Dim edited As Color
+        Dim stayed, moved As Boolean
         Run(Sub()
                 Pick("North Shore", "Dockside Grill")
                 main.b(11).Text = "Happy hour"
@@ -75,8 +76,15 @@ Public Class MainFormTests
                 main.b(7).Text = ""
                 Raise("b1_KeyPress", main.b(7), New KeyPressEventArgs(ChrW(Keys.Enter)))
                 main.b(9).Text = "4321"
+                main.b(4).Focus()
+                Raise("b1_KeyPress", main.b(4), New KeyPressEventArgs("'"c))
+                stayed = main.b(4).Focused
+                Raise("b1_KeyDown", main.b(4), New KeyEventArgs(Keys.Up))
+                moved = main.b(3).Focused
                 main.btnSave.PerformClick()
             End Sub)
+        Assert.True(stayed, "an apostrophe moved the focus")
+        Assert.True(moved, "the Up arrow did not move the focus")
         Assert.Equal(Color.Red, edited)
         Assert.Equal("North Shore", main.b(3).Text)
         Assert.Equal("0", main.b(7).Text)
@@ -96,6 +104,18 @@ Public Class MainFormTests
             End Sub)
         Assert.Equal("VENUE 123 NOT FOUND", Prompts.Single())
         Assert.Equal(Color.Red, main.btnSave.ThemeColor)
+        Answer()
+        Answer()
+        Run(Sub()
+                Pick("Harbour", "Lighthouse Lounge")
+                main.b(13).Text = "x"
+                main.btnSave.PerformClick()
+                main.btnOrg.PerformClick()
+                main.b(4).Text = "Nowhere"
+                main.btnSave.PerformClick()
+            End Sub)
+        Assert.Equal(2, Prompts.Count)
+        Assert.All(Prompts, Sub(p) Assert.StartsWith("UPDATE VENUE||NEED A VENUE", p))
     End Sub
 
     <Fact>
