@@ -128,7 +128,7 @@ Public Class PrintReport
             ' The paging and total fields are shared by every report on this form, so they are
             ' cleared before the next report uses them.
             PrintVarsReset()
-            RemoveHandler doc.PrintPage, AddressOf doc_PrintTransactions
+            RemoveHandler doc.PrintPage, AddressOf doc_PrintTransferlog
         End If
     End Sub
 
@@ -253,12 +253,13 @@ Public Class PrintReport
     End Sub
 
     Public Sub PrintVenueListForm()
+        Dim pdf As String = Path.Combine(Path.GetTempPath(), "test.pdf")
         Try
             Dim str As String = ""
 
             'New Document
             idoc = New Document(iTextSharp.text.PageSize.LETTER, 10, 10, 10, 10)
-            wrt = PdfWriter.GetInstance(idoc, New FileStream("C:\test.pdf", FileMode.Create))
+            wrt = PdfWriter.GetInstance(idoc, New FileStream(pdf, FileMode.Create))
             idoc.Open()
 
             ' The table has eight columns. Each venue adds exactly eight cells in the order below,
@@ -311,13 +312,15 @@ Public Class PrintReport
             idoc.Add(tbl)
             idoc.Close()
 
-        Catch
+        Catch ex As Exception
+            ans = qa.Answer("VENUE LIST FAILED!||" & ex.Message, Qax.Presets.onlyOK, "", 0, 0, 408, 496)
+            Exit Sub
         End Try
 
         Try
             ' Process.Start opens the file with whatever program is associated with PDF on this
             ' machine.
-            Process.Start("C:\test.pdf")
+            Process.Start(pdf)
         Catch
         End Try
 
@@ -1238,13 +1241,14 @@ Public Class PrintReport
     End Sub
 
     Public Sub PrintTrackReport()
-        ' The track report uses the same day-report call and page count as PrintDayReport, but its
-        ' handler draws only the tracks table.
+        ' The track report uses the same day-report call as PrintDayReport, but its handler draws
+        ' only the tracks table, so tracks start on page 1.
         If cmy = "" Then Exit Sub
         pp = wsd.GetDayReport(lid, org, grp, sDt, eDt, InLocale)
         If pp.exm <> "success" Then
             ans = qa.Answer("NO TRANSACTIONS RETURNED!", Qax.Presets.onlyOK, "", 0, 0, 408, 496)
         Else
+            If InLocale Then Currency = exc Else Currency = "US$"
 
             ItemCount = 40
             StartItem = -1 * ItemCount
@@ -1252,7 +1256,7 @@ Public Class PrintReport
             If pp.ctid + pp.cspt + pp.ctps < 25 Then
                 MaxPage = 1
             Else
-                MaxPage = 1 + Math.Ceiling(pp.ctid / ItemCount)
+                MaxPage = Math.Ceiling(pp.ctid / ItemCount)
             End If
             Page = 0
             doc = New PrintDocument
@@ -1270,7 +1274,7 @@ Public Class PrintReport
             PrintVarsReset()
             ' Handler removal follows disposal of the document, and doc then refers to a disposed
             ' object.
-            RemoveHandler doc.PrintPage, AddressOf doc_PrintDayReport
+            RemoveHandler doc.PrintPage, AddressOf doc_PrintTrackReport
 
         End If
 
@@ -1337,8 +1341,7 @@ Public Class PrintReport
             yp += f08.Height + 2
             .DrawLine(Pens.Black, 100, yp, 750, yp)
             y0 = CInt(yp)
-            ' Tracks start on page 1 here. StartItem advances by 40 on every call, and a page past
-            ' the last track gets headers only.
+            ' Tracks start on page 1 here. StartItem advances by 40 on every call.
             For i = StartItem To EndItem
                 yp += 5
                 s = pp.tid(i).trk

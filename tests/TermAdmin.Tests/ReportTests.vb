@@ -95,15 +95,24 @@ Public Class ReportTests
                 eDt = Last
                 Report().PrintTrackReport()
             End Sub)
-        Assert.Equal(2, count)
+        Assert.Equal(1, count)
     End Sub
 
     <Fact>
     Public Sub TheVenueListIsWrittenAsAPdf()
-        Dim pdf As String = "C:\test.pdf"
+        Dim pdf As String = Path.Combine(Path.GetTempPath(), "test.pdf")
         File.Delete(pdf)
         Run(Sub() main.btnVenueList.PerformClick())
         Assert.Equal("%PDF", File.ReadAllText(pdf).Substring(0, 4))
+        File.Delete(pdf)
+        Directory.CreateDirectory(pdf)
+        Answer()
+        Try
+            Run(Sub() main.btnVenueList.PerformClick())
+        Finally
+            Directory.Delete(pdf)
+        End Try
+        Assert.StartsWith("VENUE LIST FAILED!", Prompts.Single())
     End Sub
 
     Private Function Report() As PrintReport
