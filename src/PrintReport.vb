@@ -1389,7 +1389,7 @@ Public Class PrintReport
     ''' <summary>
     ''' The form is made visible as soon as it loads.
     ''' </summary>
-    Private Sub PrintShop_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrintReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Show()
     End Sub
 

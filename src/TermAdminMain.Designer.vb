@@ -92,7 +92,7 @@ Partial Class TermAdminMain
         Me.btnAddGroup = New Buttons.Buttons
         Me.btnAddVenue = New Buttons.Buttons
         Me.btnOrg = New Buttons.Buttons
-        Me.Buttons1 = CType(New Buttons.Buttons, Buttons.Buttons)
+        Me.btnSetPots = CType(New Buttons.Buttons, Buttons.Buttons)
         Me.btnRegister = New Buttons.Buttons
         Me.btnMove = New Buttons.Buttons
         Me.Panel4.SuspendLayout()
@@ -1014,21 +1014,21 @@ Partial Class TermAdminMain
         Me.btnOrg.ToggleColor = System.Drawing.Color.Gray
         Me.btnOrg.Transparency = CType(0, Short)
         '
-        'Buttons1
+        'btnSetPots
         '
-        Me.Buttons1.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.Buttons1.ButtonTheme = Buttons.Buttons.Themes.Bar
-        Me.Buttons1.Font = New System.Drawing.Font("Lucida Sans", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Buttons1.ForeColor = System.Drawing.Color.GhostWhite
-        Me.Buttons1.Location = New System.Drawing.Point(556, 156)
-        Me.Buttons1.Name = "Buttons1"
-        Me.Buttons1.Size = New System.Drawing.Size(131, 38)
-        Me.Buttons1.TabIndex = 402
-        Me.Buttons1.Tag = "7"
-        Me.Buttons1.Text = "SET POTS"
-        Me.Buttons1.ThemeColor = System.Drawing.Color.SteelBlue
-        Me.Buttons1.ToggleColor = System.Drawing.Color.SteelBlue
-        Me.Buttons1.Transparency = CType(0, Short)
+        Me.btnSetPots.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.btnSetPots.ButtonTheme = Buttons.Buttons.Themes.Bar
+        Me.btnSetPots.Font = New System.Drawing.Font("Lucida Sans", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSetPots.ForeColor = System.Drawing.Color.GhostWhite
+        Me.btnSetPots.Location = New System.Drawing.Point(556, 156)
+        Me.btnSetPots.Name = "btnSetPots"
+        Me.btnSetPots.Size = New System.Drawing.Size(131, 38)
+        Me.btnSetPots.TabIndex = 402
+        Me.btnSetPots.Tag = "7"
+        Me.btnSetPots.Text = "SET POTS"
+        Me.btnSetPots.ThemeColor = System.Drawing.Color.SteelBlue
+        Me.btnSetPots.ToggleColor = System.Drawing.Color.SteelBlue
+        Me.btnSetPots.Transparency = CType(0, Short)
         '
         'btnRegister
         '
@@ -1071,7 +1071,7 @@ Partial Class TermAdminMain
         Me.ControlBox = False
         Me.Controls.Add(Me.btnMove)
         Me.Controls.Add(Me.btnRegister)
-        Me.Controls.Add(Me.Buttons1)
+        Me.Controls.Add(Me.btnSetPots)
         Me.Controls.Add(Me.btnOrg)
         Me.Controls.Add(Me.btnAddVenue)
         Me.Controls.Add(Me.btnAddGroup)
@@ -1160,7 +1160,7 @@ Partial Class TermAdminMain
     Friend WithEvents btnAddVenue As Buttons.Buttons
     Friend WithEvents btnSave As Buttons.Buttons
     Friend WithEvents btnOrg As Buttons.Buttons
-    Friend WithEvents Buttons1 As Buttons.Buttons
+    Friend WithEvents btnSetPots As Buttons.Buttons
     Friend WithEvents btnRegister As Buttons.Buttons
     Friend WithEvents btnMove As Buttons.Buttons
     Friend WithEvents labVenueBal As System.Windows.Forms.Label

@@ -631,7 +631,7 @@ Public Class TermAdminMain
         SendMessage()
     End Sub
 
-    Private Sub Buttons1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttons1.Click
+    Private Sub btnSetPots_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetPots.Click
         Dim pots As New SetPots
         pots.ShowDialog(Me)
     End Sub
@@ -762,7 +762,7 @@ Public Class TermAdminMain
     End Sub
 
 
-    Private Sub Buttons3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegister.Click
+    Private Sub btnRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegister.Click
         TransferLogPrint()
 
     End Sub

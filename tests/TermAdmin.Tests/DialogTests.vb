@@ -58,7 +58,7 @@ Public Class DialogTests
                                p.btnClose.PerformClick()
                            End Sub)
         AnswerDates("2026-12-24")
-        Run(Sub() main.Buttons1.PerformClick())
+        Run(Sub() main.btnSetPots.PerformClick())
         Assert.DoesNotContain("0XH", tracks)
         Assert.DoesNotContain("DLG", tracks)
         Assert.DoesNotContain("WPS", tracks)
