@@ -150,7 +150,7 @@ Public Class PrintReport
             e.PageSettings.Margins.Bottom = 0
             e.PageSettings.Margins.Right = 0
             With e.Graphics
-                Dim i, ns, xp As Integer
+                Dim i As Integer
                 Dim ds As SizeF
                 Dim yp As Single
                 Dim s As String
@@ -187,12 +187,10 @@ Public Class PrintReport
                 yp += f06.Height + 2
                 .DrawLine(Pens.Black, 40, yp, 1000, yp)
                 yp += 4
-                ns = 0
                 ' This is backed off one row height so that the first loop iteration's increment
                 ' places row one right under the header rule.
                 yp -= f08.Height
                 For i = StartItem To EndItem
-                    ns = ns + 1
                     yp += f08.Height
                     s = zx.trx(i).dat
                     ds = .MeasureString(s, f06)
@@ -255,8 +253,6 @@ Public Class PrintReport
     Public Sub PrintVenueListForm()
         Dim pdf As String = Path.Combine(Path.GetTempPath(), "test.pdf")
         Try
-            Dim str As String = ""
-
             'New Document
             idoc = New Document(iTextSharp.text.PageSize.LETTER, 10, 10, 10, 10)
             wrt = PdfWriter.GetInstance(idoc, New FileStream(pdf, FileMode.Create))
@@ -284,8 +280,7 @@ Public Class PrintReport
             cel.HorizontalAlignment = 1
             tbl.AddCell(cel)
 
-            Dim n, h, i, j, m As Integer
-            h = 758
+            Dim i, j, m As Integer
             m = 0
             i = 0
             j = 0
@@ -370,7 +365,7 @@ Public Class PrintReport
             e.PageSettings.Margins.Bottom = 0
             e.PageSettings.Margins.Right = 0
             With e.Graphics
-                Dim i, ns, xp As Integer
+                Dim i As Integer
                 Dim ds As SizeF
                 Dim yp As Single
                 Dim s As String
@@ -418,12 +413,10 @@ Public Class PrintReport
                 yp += f06.Height + 2
                 .DrawLine(Pens.Black, 40, yp, 1000, yp)
                 yp += 4
-                ns = 0
                 ' This is backed off one row height because the loop adds a row height before
                 ' drawing each row.
                 yp -= f08.Height
                 For i = StartItem To EndItem
-                    ns = ns + 1
                     yp += f08.Height
                     s = tx.trx(i).tid
                     ds = .MeasureString(s, f06)
@@ -915,7 +908,7 @@ Public Class PrintReport
         e.PageSettings.Margins.Bottom = 0
         e.PageSettings.Margins.Right = 0
         With e.Graphics
-            Dim i, ns, xp, y0, y1 As Integer
+            Dim i, y0, y1 As Integer
             Dim ds As SizeF
             Dim yp As Single
             Dim s As String
@@ -1288,7 +1281,7 @@ Public Class PrintReport
         e.PageSettings.Margins.Bottom = 0
         e.PageSettings.Margins.Right = 0
         With e.Graphics
-            Dim i, ns, xp, y0, y1 As Integer
+            Dim i, y0, y1 As Integer
             Dim ds As SizeF
             Dim yp As Single
             Dim s As String

@@ -62,7 +62,6 @@ Public Class TermAdminMain
         GetOrg()
     End Sub
     Public Sub GetOrg()
-        Dim vera As String = ""
         Dim x() As String
         odx = -1
         gdx = -1
@@ -214,7 +213,6 @@ Public Class TermAdminMain
         lstGrp.SelectedIndex = -1
     End Sub
     Private Sub DisplayVen()
-        Dim tsrch As String = ""
         lstVen.Items.Clear()
         lstVen.Columns(1).Width = 0
         Dim i As Integer
@@ -367,12 +365,9 @@ Public Class TermAdminMain
 
         Dim orgTotal As Double = 0.0
         Dim grpTotal As Double = 0.0
-        Dim venTotal As Double = 0.0
         Dim venBal As Double = 0.0
 
-        Dim sven As String = ""
         Dim bal As String = ""
-        Dim vbal As Double
         Dim strz As String = ""
         Dim ox, ex As Integer
         Dim gx, gx1 As Integer

@@ -113,7 +113,7 @@ Module TermAdminMod
         Return t
     End Function
     Public Function Ordinal(ByVal n As Integer) As String
-        Dim i As Integer, s() As String
+        Dim s() As String
         Dim t As String = "", x As Integer = 0
 
         'Purpose: Converts a positive numeric value into a word string.  Will do 1 - 99.
