@@ -1,7 +1,7 @@
 Imports System.Drawing
 Imports System.Linq
 
-' The main form's jobs, each run through its buttons and lists against the hub stand-in.
+' The main form's work, each part run through its buttons and lists against the hub stand-in.
 Public Class MainFormTests
     Public Sub New()
         Ui.Start()

@@ -1,4 +1,4 @@
-' The module's rules that the jobs rest on.
+' The module's rules that the main form and the reports rest on.
 Public Class RuleTests
     Public Sub New()
         Ui.Start()
